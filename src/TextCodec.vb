@@ -16,7 +16,7 @@ Friend Class TextCodec
 
 #Region "Member Methods"
     Friend Shared Sub ApplyOption(ByVal value As Boolean)
-
+        optionFlag = value
     End Sub
 
     Friend Shared Function InvertString(ByVal input As String) As String
@@ -46,7 +46,10 @@ Friend Class TextCodec
     End Function
 
     Friend Shared Sub ResetState()
-
+        optionFlag = False
+        firstFlag = False
+        secondFlag = False
+        thirdFlag = False
     End Sub
 #End Region
 

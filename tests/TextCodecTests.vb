@@ -16,4 +16,15 @@ Public Class TextCodecTests
         Assert.Throws(Of FormatException)(Function() TextCodec.DecodeBase64String("not base64!"))
     End Sub
 
+    <Fact>
+    Public Sub ApplyOptionIsKeptUntilResetState()
+        Dim optionFlag = GetType(TextCodec).GetField("optionFlag", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        TextCodec.ApplyOption(True)
+        Assert.True(CBool(optionFlag.GetValue(Nothing)))
+        TextCodec.ResetState()
+        Assert.False(CBool(optionFlag.GetValue(Nothing)))
+        Assert.Equal(0, TextCodec.GetZeroValue())
+        Assert.Null(TextCodec.GetNullObject())
+    End Sub
+
 End Class
