@@ -27,8 +27,7 @@ Friend Module ResourceAccess
             If Object.ReferenceEquals(_resourceMan, Nothing) Then
                 ' The base name is decoded at run time and resolved against the assembly
                 ' containing this module.
-                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(TextCodec.DecodeBase64String("VABvAHUAYwBoAEIAcgBvAHcAcwBlAHIALgBSAGUAcwBvAHUAcgBjAGUAcwA="), GetType(ResourceAccess).Assembly)
-                _resourceMan = temp
+                _resourceMan = New Global.System.Resources.ResourceManager(TextCodec.DecodeBase64String("VABvAHUAYwBoAEIAcgBvAHcAcwBlAHIALgBSAGUAcwBvAHUAcgBjAGUAcwA="), GetType(ResourceAccess).Assembly)
             End If
             Return _resourceMan
         End Get
