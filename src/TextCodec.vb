@@ -33,8 +33,7 @@ Friend Class TextCodec
     Friend Shared Function DecodeBase64String(ByVal input As String) As String
         Dim bytes() As Byte = Convert.FromBase64String(input)
         ' Bytes are read as UTF-16 little-endian, two bytes per character.
-        Dim decoded As String = Text.Encoding.Unicode.GetString(bytes, 0, bytes.Length)
-        Return decoded
+        Return Text.Encoding.Unicode.GetString(bytes, 0, bytes.Length)
     End Function
 
     Friend Shared Function GetZeroValue() As Integer
